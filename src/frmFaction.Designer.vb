@@ -1,0 +1,4 @@
+Partial Class frm势力
+    Inherits System.Windows.Forms.Form
+
+End Class

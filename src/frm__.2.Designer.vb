@@ -1,0 +1,51 @@
+Partial Class frm势力
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbo总司令 As DK4MOD_Configurator.ImageComboBox
+    Friend WithEvents txt As System.Windows.Forms.TextBox
+    Friend WithEvents cbo风格 As DK4MOD_Configurator.ComboBoxEx
+    Friend WithEvents lbl总部 As System.Windows.Forms.Label
+    Friend WithEvents cbo总部 As DK4MOD_Configurator.ComboBoxEx
+    Friend WithEvents lbl金币 As System.Windows.Forms.Label
+    Friend WithEvents num金币 As DK4MOD_Configurator.NumericUpDownEx
+    Friend WithEvents cbo头领势力 As DK4MOD_Configurator.ImageComboBox
+    Friend WithEvents lbl势力值0 As System.Windows.Forms.Label
+    Friend WithEvents num势力值0 As DK4MOD_Configurator.NumericUpDownEx
+    Friend WithEvents lbl势力值1 As System.Windows.Forms.Label
+    Friend WithEvents num势力值1 As DK4MOD_Configurator.NumericUpDownEx
+    Friend WithEvents lbl势力值2 As System.Windows.Forms.Label
+    Friend WithEvents num势力值2 As DK4MOD_Configurator.NumericUpDownEx
+    Friend WithEvents lbl势力值3 As System.Windows.Forms.Label
+    Friend WithEvents num势力值3 As DK4MOD_Configurator.NumericUpDownEx
+    Friend WithEvents lbl势力值4 As System.Windows.Forms.Label
+    Friend WithEvents num势力值4 As DK4MOD_Configurator.NumericUpDownEx
+    Friend WithEvents lbl势力值5 As System.Windows.Forms.Label
+    Friend WithEvents num势力值5 As DK4MOD_Configurator.NumericUpDownEx
+    Friend WithEvents lbl势力值6 As System.Windows.Forms.Label
+    Friend WithEvents num势力值6 As DK4MOD_Configurator.NumericUpDownEx
+    Friend WithEvents pnl As System.Windows.Forms.Panel
+    Friend WithEvents pic势力0 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力2 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力1 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力9 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力8 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力7 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力6 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力5 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力4 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力3 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力13 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力12 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力11 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力10 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力15 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力14 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力24 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力23 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力22 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力21 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力20 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力19 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力18 As DK4MOD_Configurator.PictureBoxEx
+    Friend WithEvents pic势力17 As DK4MOD_Configurator.PictureBoxEx
+End Class

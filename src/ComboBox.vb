@@ -43,7 +43,7 @@ Class ImageComboBox
         End Set
     End Property
 
-    Default Public Property ImageItems(n As Integer) As ImageItem
+    Default Public Property Item(n As Integer) As ImageItem
         Get
             ' An index out of range, or an entry that is not an ImageItem, gives Nothing instead
             ' of throwing.
@@ -146,7 +146,7 @@ Class ItemPicker
         End Sub
     End Class
 
-    Default Public Property ImageItems(n As Integer) As ImageItem
+    Default Public Property Item(n As Integer) As ImageItem
         Get
             If Not n < 0 AndAlso Not n > Items.Count - 1 Then
                 Return TryCast(Items(n), ImageItem)

@@ -49,13 +49,13 @@ Friend Module m技能
     End Function
     ''' <summary>
     ''' Each skill is (ability1 + ability2) * (lv + 100) \ 150, capped at 技能上限. For example, 50 + 40
-    ''' at lv 20 gives 72. a must cover every Ability1 and Ability2 index.
+    ''' at lv 20 gives 72. a must cover every 能力(0) and 能力(1) index.
     ''' </summary>
     Public Function 技能值(ByVal a() As Byte, ByVal lv As Integer) As Integer()
         Dim b(UBound(i技能)) As Integer
         For c As Integer = 0 To UBound(b)
             With i技能(c)
-                b(c) = a(.Ability1) + a(.Ability2)
+                b(c) = a(.能力(0)) + a(.能力(1))
                 b(c) *= (lv + 100)
                 b(c) \= 150
                 If b(c) >= i扩展.技能上限 Then b(c) = i扩展.技能上限

@@ -79,13 +79,11 @@ Partial Friend Class frm势力
     End Sub
 
     Sub InitializeControl2()
-        ' Each job runs through the delegate's BeginInvoke on a thread-pool thread. The three can
+        ' Each job runs through the delegate's BeginInvoke on a thread-pool thread. The two can
         ' run at the same time and may still be running when this method returns.
-        Dim control As New MethodInvoker(AddressOf suppress势力头领)
+        Dim control As New MethodInvoker(AddressOf 更新下拉选单)
         control.BeginInvoke(AddressOf myCallBack, Nothing)
-        control = New MethodInvoker(AddressOf suppress据点)
-        control.BeginInvoke(AddressOf myCallBack, Nothing)
-        control = New MethodInvoker(AddressOf suppress港口所属)
+        control = New MethodInvoker(AddressOf 更新图片)
         control.BeginInvoke(AddressOf myCallBack, Nothing)
 
         ' This flag is set as soon as the jobs are started, not when they finish.
@@ -150,7 +148,10 @@ Partial Friend Class frm势力
     End Sub
 
     Private Sub cbo_SelectedIndexChanged(ByVal sender As DK4MOD_Configurator.ComboBoxEx, ByVal e As System.EventArgs) _
-                                    Handles cbo风格.SelectedIndexChanged, cbo头领势力.SelectedIndexChanged, cbo总司令.SelectedIndexChanged, cbo总部.SelectedIndexChanged
+                                    Handles cbo风格.SelectedIndexChanged, cbo头领势力.SelectedIndexChanged, cbo总司令.SelectedIndexChanged, cbo总部.SelectedIndexChanged, _
+                                    cbo关系0.SelectedIndexChanged, cbo关系1.SelectedIndexChanged, cbo关系2.SelectedIndexChanged, cbo关系3.SelectedIndexChanged, cbo关系4.SelectedIndexChanged, cbo关系5.SelectedIndexChanged, cbo关系6.SelectedIndexChanged, cbo关系7.SelectedIndexChanged, cbo关系8.SelectedIndexChanged, _
+                                    cbo关系9.SelectedIndexChanged, cbo关系10.SelectedIndexChanged, cbo关系11.SelectedIndexChanged, cbo关系12.SelectedIndexChanged, cbo关系13.SelectedIndexChanged, cbo关系14.SelectedIndexChanged, cbo关系15.SelectedIndexChanged, cbo关系16.SelectedIndexChanged, _
+                                    cbo关系17.SelectedIndexChanged, cbo关系18.SelectedIndexChanged, cbo关系19.SelectedIndexChanged, cbo关系20.SelectedIndexChanged, cbo关系21.SelectedIndexChanged, cbo关系22.SelectedIndexChanged, cbo关系23.SelectedIndexChanged, cbo关系24.SelectedIndexChanged
 
         ' The focus check keeps GetInfo's loading of a record from being written back to all
         ' selected records.
@@ -200,7 +201,10 @@ Partial Friend Class frm势力
 
     Private Sub num_ValueChanged(ByVal sender As DK4MOD_Configurator.NumericUpDownEx, ByVal e As System.EventArgs) _
                                     Handles num金币.ValueChanged, num势力值0.ValueChanged, num势力值1.ValueChanged, num势力值2.ValueChanged, num势力值3.ValueChanged, _
-                                    num势力值4.ValueChanged, num势力值5.ValueChanged, num势力值6.ValueChanged
+                                    num势力值4.ValueChanged, num势力值5.ValueChanged, num势力值6.ValueChanged, _
+                                    num友好0.ValueChanged, num友好1.ValueChanged, num友好2.ValueChanged, num友好3.ValueChanged, num友好4.ValueChanged, num友好5.ValueChanged, num友好6.ValueChanged, num友好7.ValueChanged, num友好8.ValueChanged, num友好9.ValueChanged, _
+                                    num友好10.ValueChanged, num友好11.ValueChanged, num友好12.ValueChanged, num友好13.ValueChanged, num友好14.ValueChanged, num友好15.ValueChanged, num友好16.ValueChanged, num友好17.ValueChanged, _
+                                    num友好18.ValueChanged, num友好19.ValueChanged, num友好20.ValueChanged, num友好21.ValueChanged, num友好22.ValueChanged, num友好23.ValueChanged, num友好24.ValueChanged
 
         ' Only focused edits are written back. GetInfo sets control values from code, which raises
         ' ValueChanged without focus and must not be copied to every selected record.
@@ -251,7 +255,8 @@ Partial Friend Class frm势力
     Private Sub pic_MouseEnter(ByVal sender As PictureBoxEx, ByVal e As System.EventArgs) _
                                 Handles pic势力12.MouseEnter, pic势力11.MouseEnter, pic势力10.MouseEnter, pic势力9.MouseEnter, pic势力8.MouseEnter, pic势力7.MouseEnter, pic势力6.MouseEnter, pic势力5.MouseEnter, _
                                 pic势力4.MouseEnter, pic势力3.MouseEnter, pic势力2.MouseEnter, pic势力24.MouseEnter, pic势力23.MouseEnter, pic势力15.MouseEnter, pic势力14.MouseEnter, pic势力13.MouseEnter, _
-                                pic势力1.MouseEnter, pic势力0.MouseEnter
+                                pic势力1.MouseEnter, pic势力0.MouseEnter, pic势力16.MouseEnter, pic势力17.MouseEnter, pic势力18.MouseEnter, pic势力19.MouseEnter, pic势力20.MouseEnter, _
+                                pic势力21.MouseEnter, pic势力22.MouseEnter
         If exe Is Nothing Then Exit Sub
 
         If sender.Name.StartsWith("pic势力") Then
@@ -266,7 +271,8 @@ Partial Friend Class frm势力
     Private Sub pic_MouseLeave(ByVal sender As PictureBoxEx, ByVal e As System.EventArgs) _
                                 Handles pic势力12.MouseLeave, pic势力11.MouseLeave, pic势力10.MouseLeave, pic势力9.MouseLeave, pic势力8.MouseLeave, pic势力7.MouseLeave, pic势力6.MouseLeave, pic势力5.MouseLeave, _
                                 pic势力4.MouseLeave, pic势力3.MouseLeave, pic势力2.MouseLeave, pic势力24.MouseLeave, pic势力15.MouseLeave, pic势力14.MouseLeave, pic势力13.MouseLeave, _
-                                pic势力1.MouseLeave, pic势力0.MouseLeave
+                                pic势力1.MouseLeave, pic势力0.MouseLeave, pic势力16.MouseLeave, pic势力17.MouseLeave, pic势力18.MouseLeave, pic势力19.MouseLeave, pic势力20.MouseLeave, _
+                                pic势力21.MouseLeave, pic势力22.MouseLeave, pic势力23.MouseLeave
         tip.Hide(sender)
     End Sub
 End Class

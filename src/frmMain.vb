@@ -1,0 +1,3 @@
+Friend Class frmMain
+
+End Class

@@ -49,9 +49,9 @@ Partial Class frmLvw
         Me.lvw.FullRowSelect = True
         Me.lvw.GridLines = True
         Me.lvw.HideSelection = False
-        Me.lvw.Location = New System.Drawing.Point(28, 0)
+        Me.lvw.Location = New System.Drawing.Point(52, 0)
         Me.lvw.Name = "lvw"
-        Me.lvw.Size = New System.Drawing.Size(772, 371)
+        Me.lvw.Size = New System.Drawing.Size(748, 371)
         Me.lvw.TabIndex = 1
         Me.lvw.UseCompatibleStateImageBehavior = False
         Me.lvw.View = System.Windows.Forms.View.Details
@@ -64,7 +64,7 @@ Partial Class frmLvw
         Me.tab.Multiline = True
         Me.tab.Name = "tab"
         Me.tab.SelectedIndex = 0
-        Me.tab.Size = New System.Drawing.Size(28, 371)
+        Me.tab.Size = New System.Drawing.Size(52, 371)
         Me.tab.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
         Me.tab.TabIndex = 0
         '

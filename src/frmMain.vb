@@ -1,3 +1,82 @@
+''' <summary>
+''' The main window: opens a game, switches its World file, shows one page at a time in pnl and
+''' saves the edits.
+''' </summary>
 Friend Class frmMain
 
+    Private Sub btn打开_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn打开.Click
+        If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+        打开游戏(dlg.FileName)
+        For Each item As ToolStripItem In tool.Items
+            item.Enabled = True
+        Next
+        更新页面()
+    End Sub
+
+    Private Sub btnWorld_DropDownItemClicked(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs) Handles btnWorld.DropDownItemClicked
+        载入世界(e.ClickedItem.Tag)
+        更新页面()
+    End Sub
+
+    ''' <summary>
+    ''' After a game or World file is loaded: btnWorld names the World file and lists the others,
+    ''' every page initializes again from the new data, and the page shown is rebuilt.
+    ''' </summary>
+    Private Sub 更新页面()
+        btnWorld.Text = IO.Path.GetFileNameWithoutExtension(world.路径)
+        btnWorld.DropDownItems.Clear()
+        For Each f As String In 世界文件()
+            btnWorld.DropDownItems.Add(IO.Path.GetFileNameWithoutExtension(f)).Tag = f
+        Next
+        frm海员.ControlInitialized = False : frm海员.ControlInitialized2 = False
+        frm舰队.ControlInitialized = False : frm舰队.ControlInitialized2 = False
+        frm宝物.ControlInitialized = False
+        frm港口.ControlInitialized = False : frm港口.ControlInitialized2 = False
+        frm势力.ControlInitialized = False : frm势力.ControlInitialized2 = False
+        If SelectedObject <> "" Then 显示页面(SelectedObject)
+    End Sub
+
+    Private Sub btn页面_Click(ByVal sender As ToolStripButton, ByVal e As EventArgs) Handles btn海员.Click, btn舰队.Click, btn宝物.Click, btn港口.Click, btn势力.Click, btn扩展.Click, btn航线图.Click
+        显示页面(sender.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the page named page in pnl: 扩展 and 航线图 themselves, the five record pages in the
+    ''' list window.
+    ''' </summary>
+    Private Sub 显示页面(ByVal page As String)
+        SelectedObject = page
+        Dim f As Form
+        Select Case page
+            Case "扩展"
+                f = frm扩展
+            Case "航线图"
+                frm航线图.InitializeControl()
+                f = frm航线图
+            Case Else
+                f = frmLvw
+        End Select
+        For Each c As Control In pnl.Controls
+            If c IsNot f Then c.Hide()
+        Next
+        ' A child form must be made one before it is first shown, or Mono never paints it.
+        With f
+            .TopLevel = False
+            .Parent = pnl
+            .Dock = DockStyle.Fill
+            .Show()
+        End With
+        Select Case page
+            Case "扩展"
+                frm扩展.GetInfo()
+            Case "航线图"
+                frm航线图.GetInfo()
+            Case Else
+                frmLvw.显示页面()
+        End Select
+    End Sub
+
+    Private Sub btn保存_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn保存.Click
+        保存全部()
+    End Sub
 End Class

@@ -1,0 +1,13 @@
+''' <summary>
+''' Mono lays out a number box's text box under its spin buttons, which hides the right-aligned
+''' value that NumericUpDownEx shows. Putting the text box in front makes the docking leave the
+''' buttons their own room.
+''' </summary>
+Partial Friend Class NumericUpDownEx
+    Protected Overrides Sub OnCreateControl()
+        MyBase.OnCreateControl()
+        For Each c As Control In Controls
+            If TypeOf c Is TextBox Then c.BringToFront()
+        Next
+    End Sub
+End Class

@@ -5,8 +5,12 @@
 Friend Class frmMain
 
     Private Sub btn打开_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn打开.Click
-        If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
-        打开游戏(dlg.FileName)
+        If dlg.ShowDialog() = DialogResult.OK Then 打开(dlg.FileName)
+    End Sub
+
+    ''' <summary>Opens the game whose exe is path and enables the page commands and Save.</summary>
+    Friend Sub 打开(ByVal path As String)
+        打开游戏(path)
         For Each item As ToolStripItem In tool.Items
             item.Enabled = True
         Next
@@ -14,7 +18,11 @@ Friend Class frmMain
     End Sub
 
     Private Sub btnWorld_DropDownItemClicked(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs) Handles btnWorld.DropDownItemClicked
-        载入世界(e.ClickedItem.Tag)
+        切换世界(e.ClickedItem.Tag)
+    End Sub
+
+    Friend Sub 切换世界(ByVal path As String)
+        载入世界(path)
         更新页面()
     End Sub
 
@@ -45,7 +53,6 @@ Friend Class frmMain
     ''' list window.
     ''' </summary>
     Private Sub 显示页面(ByVal page As String)
-        SelectedObject = page
         Dim f As Form
         Select Case page
             Case "扩展"
@@ -56,6 +63,8 @@ Friend Class frmMain
             Case Else
                 f = frmLvw
         End Select
+        ' Set once the page's form is made: frm航线图 already redraws its map while it is made.
+        SelectedObject = page
         For Each c As Control In pnl.Controls
             If c IsNot f Then c.Hide()
         Next

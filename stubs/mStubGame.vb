@@ -350,7 +350,8 @@ Module mStubGame
         ' Q sprites: the program shows the area (18, 8, 20, 36) and makes the colour of its bottom-left
         ' pixel transparent, so the sprite leaves that corner to the background.
         For i As Integer = 0 To 38
-            写Ls(p(String.Format("Chara{0:D2}.DK4", i)), 图(1, Function(k) Bmp(40, 48, 块(2 + i, 20, 8, 35, 41))), True)
+            Dim c As Integer = 2 + i
+            写Ls(p(String.Format("Chara{0:D2}.DK4", i)), 图(1, Function(k) Bmp(40, 48, 块(c, 20, 8, 35, 41))), True)
         Next
         写Ls(p("Chara39.DK4"), 图(49, Function(k) Bmp(40, 48, 块(50 + k, 20, 8, 35, 41))), True)
         写Ls(p("Chara40.DK4"), 图(4, Function(k) Bmp(40, 48, 块(100 + k, 20, 8, 35, 41))), True)

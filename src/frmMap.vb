@@ -559,7 +559,7 @@ Friend Class frm航线图
                 ElseIf sender Is coo1 Then
                     .出海口 = sender.Coordinater.坐标
                     Dim pt坐标 As Point = .出海口
-                    For i = 0 To UBound(i舰队)
+                    For i = 0 To UBound(mkr舰队)
                         With i舰队(i)
                             ' Fleets in port whose home is this port have their markers moved to
                             ' the new exit point.

@@ -43,6 +43,30 @@ Public Class t航线图
     End Sub
 
     <Fact>
+    Public Sub 菜单改港口出海口_停在港内的舰队跟着移动()
+        ' Fleets 63 to 68 have no marker; fleet 64 and fleet 3 lie in the same port.
+        Dim port As Integer = i舰队(64).根据地
+        For Each f As Integer In {3, 64}
+            i舰队(f).根据地 = port
+            i舰队(f).状态 = 0
+        Next
+        With 窗体.frm航线图
+            .btn海域0.PerformClick()
+            .GetInfo()
+            Dim mkr As PictureBox = 标记("mkr港口" & port)
+            ' A right click on the marker opens the menu with the marker as its SourceControl.
+            .GetType().GetMethod("mkr_MouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(窗体.frm航线图, {mkr, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
+            Application.DoEvents()
+            GetType(ContextMenuStrip).GetMethod("SetSourceControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(.mnu, {mkr})
+            .coo1.Coordinater.txt.Text = "5000,2500"
+            .coo1.Coordinater.SetCoordinate()
+            .mnu.Close()
+            Assert.Equal(New Point(5000, 2500), i港口(port).出海口)
+            Assert.Equal(New Point(.pic航线图.Width \ 2 - 8, .pic航线图.Height \ 4 - 8), 标记("mkr舰队3").Location)
+        End With
+    End Sub
+
+    <Fact>
     Public Sub 拖动标记_改记录的坐标()
         With 窗体.frm航线图
             .btn海域0.PerformClick()

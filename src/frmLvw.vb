@@ -48,8 +48,7 @@ Friend Class frmLvw
         Select Case SelectedObject
             Case "海员"
                 列 = {"编号", "姓名", "势力", "星座", "性别", "个性", "隐退", "等级"}
-                For i As Integer = 0 To UBound(i能力名) : 列 = 列.Concat({能力(i)}).ToArray() : Next
-                For i As Integer = 0 To UBound(i技能名) : 列 = 列.Concat({技能(i)}).ToArray() : Next
+                列 = 列.Concat(i能力名.Select(Function(x) x.名称)).Concat(i技能名.Select(Function(x) x.名称)).ToArray()
                 组 = {"基本", "能力", "技能"} : n = UBound(i海员)
             Case "舰队"
                 列 = {"编号", "提督", "势力", "登场", "解散", "情报", "偶遇", "编队1", "编队2", "编队3", "编队4", "编队5", "根据地", "出海", "坐标", "疲劳", "命令", "货物"}
@@ -62,9 +61,7 @@ Friend Class frmLvw
                       "发展度", "武装度", "签约1", "签约2", "签约3", "特产1", "特产2", "特产3", "特产4", "特产5", "开放", "发现", "怒气", "流行1", "流行2", "状况"}
                 组 = {"基本", "建筑", "发展", "特产", "状态"} : n = UBound(i港口)
             Case "势力"
-                列 = {"编号", "名称", "总司令", "风格", "总部", "金币", "头领势力"}
-                For i As Integer = 0 To 6 : 列 = 列.Concat({海域(i)}).ToArray() : Next
-                列 = 列.Concat({"合计"}).ToArray()
+                列 = {"编号", "名称", "总司令", "风格", "总部", "金币", "头领势力", 海域(0), 海域(1), 海域(2), 海域(3), 海域(4), 海域(5), 海域(6), "合计"}
                 组 = {"基本", "势力值"} : n = UBound(i势力)
         End Select
         With lvw

@@ -6,6 +6,6 @@
 Partial Class Coordinater
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso TypeOf TopLevelControl IsNot Form Then tip.Active = False
+        If 在Mono AndAlso TypeOf TopLevelControl IsNot Form Then tip.Active = False
     End Sub
 End Class

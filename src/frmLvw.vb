@@ -31,15 +31,7 @@ Friend Class frmLvw
                 If Not frm势力.ControlInitialized2 Then frm势力.InitializeControl2()
                 page = frm势力
         End Select
-        For Each f As Form In split.Panel2.Controls
-            If f IsNot page Then f.Hide()
-        Next
-        With page
-            .TopLevel = False
-            .Parent = split.Panel2
-            .Dock = DockStyle.Fill
-            .Show()
-        End With
+        显示于(page, split.Panel2)
         建立列表()
     End Sub
 

@@ -65,16 +65,7 @@ Friend Class frmMain
         End Select
         ' Set once the page's form is made: frm航线图 already redraws its map while it is made.
         SelectedObject = page
-        For Each c As Control In pnl.Controls
-            If c IsNot f Then c.Hide()
-        Next
-        ' A child form must be made one before it is first shown, or Mono never paints it.
-        With f
-            .TopLevel = False
-            .Parent = pnl
-            .Dock = DockStyle.Fill
-            .Show()
-        End With
+        显示于(f, pnl)
         Select Case page
             Case "扩展"
                 frm扩展.GetInfo()

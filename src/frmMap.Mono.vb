@@ -7,8 +7,6 @@
 '''   the check box and the drop-down take the focus when they are used.
 ''' </summary>
 Partial Class frm航线图
-    Private ReadOnly 在Mono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
-
     Private Sub pic航线图_ControlAdded(ByVal sender As Object, ByVal e As ControlEventArgs) Handles pic航线图.ControlAdded
         If 在Mono Then e.Control.ContextMenuStrip = mnu
     End Sub

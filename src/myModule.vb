@@ -11,6 +11,8 @@ Friend Module myModule
     Friend SelectedObject As String = ""
     ''' <summary>The route map's sea area, 0 to 7.</summary>
     Friend SelectedMap As Integer
+    ''' <summary>Running under Mono, whose Windows Forms some controls work around.</summary>
+    Friend ReadOnly 在Mono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
     Private ReadOnly 设置文件 As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DK4MODConfigurator.ini")
 
     ''' <summary>
@@ -57,6 +59,22 @@ Friend Module myModule
         c宝物.ReadAll() : c宝物类型名.ReadAll()
         c能力名.ReadAll() : c技能名.ReadAll() : c技能.ReadAll() : c船舱.ReadAll() : c职务名.ReadAll()
         c发现物名.ReadAll() : c发现物_自定义.ReadAll() : c海域.ReadAll() : c交易品.ReadAll()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the page form f filling host, with host's other forms hidden. A child form must be
+    ''' made one before it is first shown, or Mono never paints it.
+    ''' </summary>
+    Friend Sub 显示于(ByVal f As Form, ByVal host As Control)
+        For Each c As Control In host.Controls
+            If c IsNot f Then c.Hide()
+        Next
+        With f
+            .TopLevel = False
+            .Parent = host
+            .Dock = DockStyle.Fill
+            .Show()
+        End With
     End Sub
 
     ''' <summary>Writes back every loaded file whose records the pages edit.</summary>

@@ -28,7 +28,8 @@ Friend Class frmMain
 
     ''' <summary>
     ''' After a game or World file is loaded: btnWorld names the World file and lists the others,
-    ''' every page initializes again from the new data, and the page shown is rebuilt.
+    ''' the route map initializes from the new data, every other page initializes again when it is
+    ''' next shown, and the page shown is rebuilt.
     ''' </summary>
     Private Sub 更新页面()
         btnWorld.Text = IO.Path.GetFileNameWithoutExtension(world.路径)
@@ -41,6 +42,8 @@ Friend Class frmMain
         frm宝物.ControlInitialized = False
         frm港口.ControlInitialized = False : frm港口.ControlInitialized2 = False
         frm势力.ControlInitialized = False : frm势力.ControlInitialized2 = False
+        ' The route map's port list is part of the loaded data: pages that rename a port write it.
+        frm航线图.InitializeControl()
         If SelectedObject <> "" Then 显示页面(SelectedObject)
     End Sub
 
@@ -58,7 +61,6 @@ Friend Class frmMain
             Case "扩展"
                 f = frm扩展
             Case "航线图"
-                frm航线图.InitializeControl()
                 f = frm航线图
             Case Else
                 f = frmLvw

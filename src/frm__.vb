@@ -229,7 +229,7 @@ Partial Friend Class frm势力
                             item.SubItems(7 + target).Text = .势力值(target)
                             ' Column 14 holds the total of all seven region values. For example,
                             ' 10, 0, 5, 0, 0, 0, 0 gives 15.
-                            item.SubItems(14).Text = .势力值(0) + .势力值(1) + .势力值(2) + .势力值(3) + .势力值(4) + .势力值(5) + .势力值(6)
+                            item.SubItems(14).Text = CInt(.势力值(0)) + .势力值(1) + .势力值(2) + .势力值(3) + .势力值(4) + .势力值(5) + .势力值(6)
                         ElseIf sender.Name.StartsWith("num友好") Then
                             ' "num友好" is five characters, so the rest of the name is the other
                             ' faction's index.

@@ -138,4 +138,31 @@ Public Class t页面
         Assert.Equal(60, i扩展.等级上限)
         Assert.Equal(LvtoXp(60, False), i扩展.经验上限)
     End Sub
+
+    <Fact>
+    Public Sub 港口改名_航线图未显示过_也写入航线图的港口列表()
+        ' No route map made yet in this run, as right after the program starts.
+        窗体.frm航线图 = Nothing
+        m测试游戏.打开()
+        显示("港口")
+        选择(4)
+        With 窗体.frm港口.txt
+            .Focus()
+            .Text = "新港"
+        End With
+        Assert.Equal("4-新港", 窗体.frm航线图.cbo.Items(4))
+    End Sub
+
+    <Fact>
+    Public Sub 势力值_七个上限的合计()
+        显示("势力")
+        选择(0)
+        For k As Integer = 0 To 6
+            With CType(窗体.frm势力.Controls("num势力值" & k), NumericUpDownEx)
+                .Focus()
+                .Value = 10000
+            End With
+        Next
+        Assert.Equal("70000", 格(0, 14))
+    End Sub
 End Class

@@ -128,7 +128,16 @@ Friend Class frmLvw
         End Select
     End Function
 
+    ''' <summary>
+    ''' A click on empty list space leaves no row to edit: the page is disabled (and greyed) until a
+    ''' row is selected again.
+    ''' </summary>
+    Private Sub lvw_ItemSelectionCleared(ByVal sender As ListViewEx, ByVal e As EventArgs) Handles lvw.ItemSelectionCleared
+        split.Panel2.Enabled = False
+    End Sub
+
     Private Sub lvw_ItemSelected(ByVal sender As ListViewEx, ByVal e As ListViewItemSelectionChangedEventArgs) Handles lvw.ItemSelected
+        split.Panel2.Enabled = True
         Select Case SelectedObject
             Case "海员" : frm海员.GetInfo()
             Case "舰队" : frm舰队.GetInfo()

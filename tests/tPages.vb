@@ -165,4 +165,16 @@ Public Class t页面
         Next
         Assert.Equal("70000", 格(0, 14))
     End Sub
+
+    <Fact>
+    Public Sub 点列表空白处_页面停用_选中行后恢复()
+        显示("海员")
+        选择()
+        Dim up As MethodInfo = GetType(ListViewEx).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance)
+        up.Invoke(lvw, {New MouseEventArgs(MouseButtons.Left, 1, lvw.ClientSize.Width - 5, lvw.TopItem.Bounds.Top + 2, 0)})
+        Assert.False(窗体.frm海员.num能力0.Enabled)
+        选择(4)
+        Assert.True(窗体.frm海员.num能力0.Enabled)
+        Assert.Equal(CDec(i海员(4).能力(0)), 窗体.frm海员.num能力0.Value)
+    End Sub
 End Class

@@ -10,4 +10,16 @@ Partial Friend Class NumericUpDownEx
             If TypeOf c Is TextBox Then c.BringToFront()
         Next
     End Sub
+
+    ' Mono's spin buttons change the value without focusing the box, and the pages write only
+    ' focused edits: an arrow press focuses the box first, as a click on it does under Windows.
+    Public Overrides Sub UpButton()
+        Focus()
+        MyBase.UpButton()
+    End Sub
+
+    Public Overrides Sub DownButton()
+        Focus()
+        MyBase.DownButton()
+    End Sub
 End Class

@@ -177,4 +177,15 @@ Public Class t页面
         Assert.True(窗体.frm海员.num能力0.Enabled)
         Assert.Equal(CDec(i海员(4).能力(0)), 窗体.frm海员.num能力0.Value)
     End Sub
+
+    <Fact>
+    Public Sub 数值框箭头_未聚焦也写入记录()
+        显示("海员")
+        选择(10)
+        lvw.Focus()
+        Dim v As Integer = i海员(10).能力(4)
+        窗体.frm海员.num能力4.UpButton()
+        Assert.Equal(v + 1, i海员(10).能力(4))
+        Assert.Equal(CStr(v + 1), 格(10, 12))
+    End Sub
 End Class

@@ -136,6 +136,7 @@ Class cLs
                     rst.WriteByte(dic(index))
                 Case 256
                     '结束标志
+                    Exit Do
                 Case Is > &H100
                     Dim len As Integer = index - &H100
                     If len > rst.Position Then Exit Do
@@ -197,7 +198,7 @@ Class cLs
                     For k As Integer = 1 To j
                         data(n) = data(Math.Max(n - i, 0))
                         n += 1
-                        If n >= UBound(data) Then Return data
+                        If n > UBound(data) Then Return data
                     Next
                     l -= j
                 End If

@@ -393,8 +393,7 @@ Module mStubGame
 
     ''' <summary>
     ''' Ls12 coding of d for the identity dictionary: a run of the previous byte becomes a copy at
-    ''' distance 1, any other byte a literal. cLs's decoder stops as soon as a copy reaches the
-    ''' second-to-last byte, so the last two bytes are always literals.
+    ''' distance 1, any other byte a literal.
     ''' </summary>
     Friend Function Ls12(ByVal d() As Byte) As Byte()
         Dim w As New c位写入
@@ -402,7 +401,7 @@ Module mStubGame
         Do While p < d.Length
             Dim n As Integer = 0
             If p > 0 Then
-                Do While p + n < d.Length - 2 AndAlso d(p + n) = d(p - 1) AndAlso n < 65535
+                Do While p + n < d.Length AndAlso d(p + n) = d(p - 1) AndAlso n < 65535
                     n += 1
                 Loop
             End If

@@ -54,6 +54,9 @@ Public Class t游戏
         ' Bustup.DK4 stores its sheets Ls12-coded; Zodiac.DK4 stores them as they are.
         Assert.True(bustup.srclen(0) < bustup.dstlen(0))
         Assert.Equal(zodiac.srclen(0), zodiac.dstlen(0))
+        ' A sheet's last 80 bytes are one colour, so its code ends in a copy that runs to the last byte.
+        Dim sheet() As Byte = bustup.item(0)
+        Assert.Equal(sheet(sheet.Length - 2), sheet(sheet.Length - 1))
         Dim a As Bitmap = cBitmap.头像(0, 0), b As Bitmap = cBitmap.头像(0, 1)
         Assert.Equal(New Size(80, 96), a.Size)
         Assert.NotEqual(a.GetPixel(40, 48), b.GetPixel(40, 48))

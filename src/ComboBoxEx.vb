@@ -26,8 +26,8 @@ Public Class ComboBoxEx
         Set(ByVal value As Integer)
             If Me.Items.Count > 0 Then
                 If _na Then
-                    If value > -1 AndAlso Me.FindString(CStr(value)) > -1 Then
-                        Me.SelectedIndex = Me.FindString(CStr(value))
+                    If value > -1 AndAlso Me.FindString(value & "-") > -1 Then
+                        Me.SelectedIndex = Me.FindString(value & "-")
                     Else
                         Me.SelectedIndex = Me.FindString("N/A")
                     End If

@@ -292,9 +292,10 @@ Module mStubGame
             汉字编码("自港口" & i, 15).CopyTo(town, &H100 * i)
         Next
         Dim discovery(&H1E0 * 200 - 1) As Byte
-        For i As Integer = 0 To 199 ' records 0 to 39 are discoveries 0 to 39; the rest are unused
-            W1(discovery, &H1E0 * i + 2, If(i < 40, i, 255))
-            If i < 40 Then 汉字编码("自发现物" & i, 15).CopyTo(discovery, &H1E0 * i + &H10)
+        For i As Integer = 0 To 199 ' records 0 to 39 are discoveries 0 to 39 but 5, which is 50; the rest are unused
+            Dim n As Integer = If(i = 5, 50, If(i < 40, i, 255))
+            W1(discovery, &H1E0 * i + 2, n)
+            If i < 40 Then 汉字编码("自发现物" & n, 15).CopyTo(discovery, &H1E0 * i + &H10)
         Next
         File.WriteAllBytes(Path.Combine(dir, "Role.DK4"), role)
         File.WriteAllBytes(Path.Combine(dir, "Npc.DK4"), npc)

@@ -65,6 +65,11 @@ Public Class t页面
         显示("港口")
         选择(2)
         Assert.Equal("港口2", 窗体.frm港口.txt.Text)
+        ' The custom discoveries lack 5 but hold 50: a port with discovery 5 shows N/A.
+        m测试游戏.打开(自定义:=True)
+        i港口(3).发现物 = 5
+        选择(3)
+        Assert.Equal("N/A", 窗体.frm港口.cbo发现物.Text)
     End Sub
 
     <Fact>

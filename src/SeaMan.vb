@@ -80,8 +80,12 @@ Friend Class frm海员
             ' The last item is the trailing N/A entry, which has no commander. Item i corresponds
             ' to faction i.
             For i = 0 To .Items.Count - 2
-                .Item(i).Image = getThumb(cBitmap.头像(总司令(i)), 32, True)
-                .Invalidate()
+                Dim itm As ImageComboBox.ImageItem = .Item(i)
+                Dim thumb As Bitmap = getThumb(cBitmap.头像(总司令(i)), 32, True)
+                交给界面(cbo势力, Sub()
+                                  itm.Image = thumb
+                                  cbo势力.Invalidate()
+                              End Sub)
             Next i
         End With
     End Sub

@@ -65,8 +65,11 @@ Partial Class frm港口
                 Dim x As Integer
                 For x = 0 To .Items.Count - 2
                     Dim image As ImageComboBox.ImageItem = .Item(x)
-                    image.Image = getThumb(cBitmap.发现物(GetInt(image.Text)), 48, True)
-                    .Invalidate()
+                    Dim thumb As Bitmap = getThumb(cBitmap.发现物(GetInt(image.Text)), 48, True)
+                    交给界面(cbo发现物, Sub()
+                                         image.Image = thumb
+                                         cbo发现物.Invalidate()
+                                     End Sub)
                 Next
             End Sub)
             p发现物asyncLoad.BeginInvoke(AddressOf myCallBack, Nothing)
@@ -126,8 +129,11 @@ Partial Class frm港口
                 Dim x As Integer
                 For x = 0 To .Items.Count - 2
                     Dim image As ItemPicker.ImageItem = .Item(x)
-                    image.Image = getThumb(cBitmap.交易品(GetInt(image.Text)), 32, False)
-                    .Invalidate(New Rectangle(image.Position, .TileSize))
+                    Dim thumb As Bitmap = getThumb(cBitmap.交易品(GetInt(image.Text)), 32, False)
+                    交给界面(ip交易品, Sub()
+                                         image.Image = thumb
+                                         ip交易品.Invalidate(New Rectangle(image.Position, ip交易品.TileSize))
+                                     End Sub)
                 Next
             End Sub)
             p交易品asyncLoad.BeginInvoke(AddressOf myCallBack, Nothing)
@@ -149,8 +155,11 @@ Partial Class frm港口
             With Me.ip势力
                 For x = 0 To .Items.Count - 2
                     Dim image As ItemPicker.ImageItem = .Item(x)
-                    image.Image = getThumb(cBitmap.头像(m势力.总司令(GetInt(image.Text))), 32, True)
-                    .Invalidate(New Rectangle(image.Position, .TileSize))
+                    Dim thumb As Bitmap = getThumb(cBitmap.头像(m势力.总司令(GetInt(image.Text))), 32, True)
+                    交给界面(ip势力, Sub()
+                                        image.Image = thumb
+                                        ip势力.Invalidate(New Rectangle(image.Position, ip势力.TileSize))
+                                    End Sub)
                 Next
             End With
         End Sub)

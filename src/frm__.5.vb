@@ -73,15 +73,17 @@ Partial Class frm舰队
 
             .AddItem(Nothing, "N/A") '-1
 
-            ' Images are filled in on a thread-pool thread after this method returns, so the list
-            ' is usable by text first. Count - 2 skips the trailing "N/A" entry, which has no
+            ' Images are made on a thread-pool thread after this method returns and handed to the
+            ' list on its own thread, so the list is usable by text first. Count - 2 skips the trailing "N/A" entry, which has no
             ' image.
             Dim async As New MethodInvoker(Sub()
-                                               Dim imgItem As ImageComboBox.ImageItem
                                                For i As Integer = 0 To .Items.Count - 2
-                                                   imgItem = .Item(i)
-                                                   imgItem.Image = getThumb(cBitmap.交易品(i), 32, False)
-                                                   .Invalidate()
+                                                   Dim itm As ImageComboBox.ImageItem = .Item(i)
+                                                   Dim thumb As Bitmap = getThumb(cBitmap.交易品(i), 32, False)
+                                                   交给界面(cbo货物, Sub()
+                                                                     itm.Image = thumb
+                                                                     cbo货物.Invalidate()
+                                                                 End Sub)
                                                Next
                                            End Sub)
             async.BeginInvoke(AddressOf myCallBack, Nothing)
@@ -101,11 +103,13 @@ Partial Class frm舰队
             imgItem.Name = -1
 
             Dim async As New MethodInvoker(Sub()
-                                               Dim picItem As ItemPicker.ImageItem
                                                For i As Integer = 0 To .Items.Count - 2
-                                                   picItem = .Item(i)
-                                                   picItem.Image = cBitmap.船(船体(i))
-                                                   .Invalidate(New Rectangle(picItem.Position, .TileSize))
+                                                   Dim picItem As ItemPicker.ImageItem = .Item(i)
+                                                   Dim pic As Bitmap = cBitmap.船(船体(i))
+                                                   交给界面(ip, Sub()
+                                                                    picItem.Image = pic
+                                                                    ip.Invalidate(New Rectangle(picItem.Position, ip.TileSize))
+                                                                End Sub)
                                                Next
                                            End Sub)
             async.BeginInvoke(AddressOf myCallBack, Nothing)
@@ -120,12 +124,14 @@ Partial Class frm舰队
     ''' </summary>
     Public Sub InitializeControl2()
         Dim async As New MethodInvoker(Sub()
-                                           Dim imgItem As ImageComboBox.ImageItem
                                            With cbo提督
                                                For i As Integer = 0 To .Items.Count - 2
-                                                   imgItem = .Item(i)
-                                                   imgItem.Image = getThumb(cBitmap.头像(i), 48, True)
-                                                   .Invalidate()
+                                                   Dim imgItem As ImageComboBox.ImageItem = .Item(i)
+                                                   Dim thumb As Bitmap = getThumb(cBitmap.头像(i), 48, True)
+                                                   交给界面(cbo提督, Sub()
+                                                                        imgItem.Image = thumb
+                                                                        cbo提督.Invalidate()
+                                                                    End Sub)
                                                Next
                                            End With
                                        End Sub)

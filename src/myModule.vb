@@ -96,6 +96,14 @@ Friend Module myModule
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Runs 做 on the thread that owns c: a page's background job hands each picture to its control
+    ''' through it. Before c's window is made, 做 runs at once.
+    ''' </summary>
+    Friend Sub 交给界面(ByVal c As Control, ByVal 做 As MethodInvoker)
+        If c.InvokeRequired Then c.BeginInvoke(做) Else 做()
+    End Sub
+
     ''' <summary>The whole number under key in [section] of the settings file; 0 when missing.</summary>
     Public Function getiniint(ByVal section As String, ByVal key As String) As Integer
         Dim lines As List(Of String) = 读设置()

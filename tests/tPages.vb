@@ -74,16 +74,23 @@ Public Class t页面
 
     <Fact>
     Public Sub 势力页_后台填入头像()
-        显示("势力")
-        With 窗体.frm势力
-            Dim 已填 As Func(Of Boolean) = Function() Enumerable.Range(0, 25).All(Function(i) CType(.pnl.Controls("pic势力" & i), PictureBoxEx).Image IsNot Nothing) _
-                AndAlso .cbo总司令.Item(0).Image IsNot Nothing AndAlso .cbo头领势力.Item(0).Image IsNot Nothing
-            Dim t As Date = Now
-            Do Until 已填() OrElse (Now - t).TotalSeconds > 20
-                Threading.Thread.Sleep(100)
-            Loop
-            Assert.True(已填())
-        End With
+        ' The background jobs hand the pictures to the controls on the thread that made them.
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            显示("势力")
+            With 窗体.frm势力
+                Dim 已填 As Func(Of Boolean) = Function() Enumerable.Range(0, 25).All(Function(i) CType(.pnl.Controls("pic势力" & i), PictureBoxEx).Image IsNot Nothing) _
+                    AndAlso .cbo总司令.Item(.cbo总司令.Items.Count - 2).Image IsNot Nothing AndAlso .cbo头领势力.Item(24).Image IsNot Nothing
+                Dim t As Date = Now
+                Do Until 已填() OrElse (Now - t).TotalSeconds > 20
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(100)
+                Loop
+                Assert.True(已填())
+            End With
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = False
+        End Try
     End Sub
 
     <Fact>

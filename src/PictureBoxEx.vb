@@ -37,9 +37,9 @@ Friend Class PictureBoxEx
         Else
             If Not (Image Is Nothing) Then
                 ' Only when disabled is the base paint skipped. The whole image is stretched into
-                ' the clip rectangle with the mBitmap.GrayScale attributes. With no image, nothing
+                ' the client area with the mBitmap.GrayScale attributes. With no image, nothing
                 ' is drawn.
-                pe.Graphics.DrawImage(Image, pe.ClipRectangle, 0, 0, Image.Width, Image.Height, GraphicsUnit.Pixel, mBitmap.GrayScale)
+                pe.Graphics.DrawImage(Image, ClientRectangle, 0, 0, Image.Width, Image.Height, GraphicsUnit.Pixel, mBitmap.GrayScale)
             End If
         End If
     End Sub

@@ -185,6 +185,15 @@ Public Class t页面
         Dim up As MethodInfo = GetType(ListViewEx).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance)
         up.Invoke(lvw, {New MouseEventArgs(MouseButtons.Left, 1, lvw.ClientSize.Width - 5, lvw.TopItem.Bounds.Top + 2, 0)})
         Assert.False(窗体.frm海员.num能力0.Enabled)
+        ' Repainted in part, the greyed portrait draws that part of its image: here the black half.
+        Dim pic As PictureBoxEx = 窗体.frm海员.pic, w As Integer = pic.ClientSize.Width, h As Integer = pic.ClientSize.Height
+        pic.Image = New Bitmap(w, h)
+        Using g As Graphics = Graphics.FromImage(pic.Image), shown As New Bitmap(w, h), g2 As Graphics = Graphics.FromImage(shown)
+            g.Clear(Color.White)
+            g.FillRectangle(Brushes.Black, 0, 0, w \ 2, h)
+            GetType(PictureBoxEx).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pic, {New PaintEventArgs(g2, New Rectangle(0, 0, w \ 2, h \ 2))})
+            Assert.True(shown.GetPixel(w * 3 \ 8, h \ 4).R < 128)
+        End Using
         选择(4)
         Assert.True(窗体.frm海员.num能力0.Enabled)
         Assert.Equal(CDec(i海员(4).能力(0)), 窗体.frm海员.num能力0.Value)

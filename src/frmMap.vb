@@ -293,8 +293,11 @@ Friend Class frm航线图
             ' centred unless the clamp moved the window, in which case it shifts toward the edge.
             Me.Cursor.Draw(g, New Rectangle(CInt((pt.X / pic航线图.Width * pic航线图.Image.Width - (x - 48 \ 2)) / 48 * bit.Width), _
                                             CInt((pt.Y / pic航线图.Height * pic航线图.Image.Height - (y - 32 \ 2)) / 32 * bit.Height), 0, 0))
+            g.Dispose()
 
+            Dim old As Image = .Image
             .Image = bit
+            If old IsNot Nothing Then old.Dispose()
 
         End With
 

@@ -303,8 +303,8 @@ Partial Class frm港口
         End If
     End Sub
     ''' <summary>
-    ''' This handler has no Focused check, so it runs its loop for every selected item whenever a
-    ''' coordinate is set, including from GetInfo.
+    ''' This handler needs no Focused check: the event comes only from the user's Enter or
+    ''' double-click in the box, not from GetInfo setting 坐标, and it writes every selected item.
     ''' </summary>
     Private Sub coo_CoordinateChanged(ByVal sender As Coordinater, ByVal e As EventArgs) Handles coo坐标.CoordinateChanged, coo出海口.CoordinateChanged
         For Each i As ListViewItem In frmLvw.lvw.SelectedItems

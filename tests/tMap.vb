@@ -67,6 +67,17 @@ Public Class t航线图
     End Sub
 
     <Fact>
+    Public Sub 放大镜_每次移动换一张图_旧图释放()
+        With 窗体.frm航线图
+            .ShowMapDetail(New Point(50, 50))
+            Dim old As Image = .pic放大镜.Image
+            .ShowMapDetail(New Point(60, 60))
+            Assert.NotSame(old, .pic放大镜.Image)
+            Assert.Throws(Of ArgumentException)(Function() old.Width)
+        End With
+    End Sub
+
+    <Fact>
     Public Sub 拖动标记_改记录的坐标()
         With 窗体.frm航线图
             .btn海域0.PerformClick()

@@ -72,6 +72,7 @@ Class ImageComboBox
             If (e.State And DrawItemState.Selected) <> 0 Then
                 Dim lgb As New LinearGradientBrush(e.Bounds, Color.Yellow, Color.Red, LinearGradientMode.BackwardDiagonal)
                 e.Graphics.FillRectangle(lgb, e.Bounds)
+                lgb.Dispose()
                 e.DrawFocusRectangle()
             Else
                 e.DrawBackground()
@@ -89,6 +90,7 @@ Class ImageComboBox
                 ' DrawRectangle covers width plus one pixels, so subtracting 1 makes the outline
                 ' exactly ImageHeight square.
                 e.Graphics.DrawRectangle(pencil, e.Bounds.X + 1, e.Bounds.Y + 1, _ImageHeight - 1, _ImageHeight - 1)
+                pencil.Dispose()
             Else
                 If Enabled Then
                     e.Graphics.DrawImage(img, imager)
@@ -98,10 +100,13 @@ Class ImageComboBox
                     e.Graphics.DrawImage(img, imager, 0, 0, img.Width, img.Height, GraphicsUnit.Pixel, mBitmap.GrayScale)
                 End If
             End If
-            Dim texter As New Rectangle(e.Bounds.X + _ImageHeight + 2, e.Bounds.Y + 1, e.Bounds.Width - _ImageHeight + 2, _ImageHeight)
+            Dim texter As New Rectangle(e.Bounds.X + _ImageHeight + 2, e.Bounds.Y + 1, e.Bounds.Width - _ImageHeight - 2, _ImageHeight)
             Dim strfmt As New StringFormat()
             strfmt.LineAlignment = StringAlignment.Center
-            e.Graphics.DrawString(itm.Text, e.Font, New SolidBrush(e.ForeColor), texter, strfmt)
+            Dim brush As New SolidBrush(e.ForeColor)
+            e.Graphics.DrawString(itm.Text, e.Font, brush, texter, strfmt)
+            brush.Dispose()
+            strfmt.Dispose()
         End If
     End Sub
 End Class
@@ -176,6 +181,7 @@ Class ItemPicker
                         ' the focus rectangle.
                         Dim lgb As New LinearGradientBrush(e.Bounds, Color.Yellow, Color.Red, LinearGradientMode.BackwardDiagonal)
                         e.Graphics.FillRectangle(lgb, e.Bounds)
+                        lgb.Dispose()
                     End If
                     e.DrawFocusRectangle()
                 End If
@@ -190,6 +196,7 @@ Class ItemPicker
                         pencil = New Pen(SystemColors.Control)
                     End If
                     e.Graphics.DrawRectangle(pencil, e.Bounds.X + 1, e.Bounds.Y + 1, _ImageHeight - 1, _ImageHeight - 1)
+                    pencil.Dispose()
                 Else
                     If Enabled Then
                         e.Graphics.DrawImage(img, imager)
@@ -197,10 +204,13 @@ Class ItemPicker
                         e.Graphics.DrawImage(img, imager, 0, 0, img.Width, img.Height, GraphicsUnit.Pixel, mBitmap.GrayScale)
                     End If
                 End If
-                Dim texter As New Rectangle(e.Bounds.X + _ImageHeight + 2, e.Bounds.Y + 1, e.Bounds.Width - _ImageHeight + 2, _ImageHeight)
+                Dim texter As New Rectangle(e.Bounds.X + _ImageHeight + 2, e.Bounds.Y + 1, e.Bounds.Width - _ImageHeight - 2, _ImageHeight)
                 Dim strfmt As New StringFormat()
                 strfmt.LineAlignment = StringAlignment.Center
-                e.Graphics.DrawString(itm.Text, Me.Font, New SolidBrush(Me.ForeColor), texter, strfmt)
+                Dim brush As New SolidBrush(Me.ForeColor)
+                e.Graphics.DrawString(itm.Text, Me.Font, brush, texter, strfmt)
+                brush.Dispose()
+                strfmt.Dispose()
         End Select
     End Sub
 

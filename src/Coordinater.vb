@@ -71,7 +71,7 @@ Friend Class Coordinater
         Dim C() As String = Split(Replace(Replace(txt.Text, " ", ""), "，", ","), ",")
         If C.Length = 2 AndAlso IsNumeric(C(0)) AndAlso IsNumeric(C(1)) Then
             tip.Show("换算中", txt, New Point(0, txt.Height), 500)
-            Dim pt As New Point(CInt(C(0)), CInt(C(1)))
+            Dim pt As New Point(CInt(Math.Max(-2, Math.Min(40001, CDbl(C(0))))), CInt(Math.Max(-2, Math.Min(20001, CDbl(C(1))))))
             If pt.X = -1 OrElse pt.Y = -1 Then
                 pt.X = -1 : pt.Y = -1
             Else

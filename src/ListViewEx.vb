@@ -315,6 +315,7 @@
             RaiseEvent ItemSelected(Me, e)
         Else
             e.Item.Focused = False
+            If SelectedIndices.Count = 0 Then SelectedItem = -1
         End If
     End Sub
 

@@ -21,10 +21,12 @@ Friend Class TabControlEx
         If CBool(e.State And DrawItemState.Selected) Then
             Dim mBrush As New SolidBrush(Color.FromArgb(41, 57, 85))
             e.Graphics.FillRectangle(mBrush, TabArea)
+            mBrush.Dispose()
             e.Graphics.DrawString(TabPages(e.Index).Text, Font, Brushes.White, TabArea, mStringFormat)
         Else
             e.Graphics.DrawString(TabPages(e.Index).Text, Font, Brushes.Black, TabArea, mStringFormat)
         End If
+        mStringFormat.Dispose()
     End Sub
 
 End Class

@@ -28,6 +28,8 @@ Class cBitmap
                 Dim Result As New Bitmap(80, 96)
                 Dim G As Graphics = Graphics.FromImage(Result)
                 G.DrawImage(Source, New Rectangle(0, 0, 80, 96), m海员.头像区域(o), GraphicsUnit.Pixel)
+                G.Dispose()
+                Source.Dispose()
                 Return Result
         End Select
         Return Nothing
@@ -43,6 +45,7 @@ Class cBitmap
             Dim Pb() As Byte = New cLs(FileName).item(0, True)
             Dim Source As Bitmap = Image.FromStream(New MemoryStream(Pb))
             Dim Result As Bitmap = Source.Clone(Rect, Imaging.PixelFormat.DontCare)
+            Source.Dispose()
             Result.MakeTransparent()
             Return Result
         Else
@@ -53,6 +56,7 @@ Class cBitmap
                     Dim Pb() As Byte = New cLs(FileName).item(0, True)
                     Dim Source As Bitmap = Image.FromStream(New MemoryStream(Pb))
                     Dim Result As Bitmap = Source.Clone(Rect, Imaging.PixelFormat.DontCare)
+                    Source.Dispose()
                     Result.MakeTransparent()
                     Return Result
                 ' Sprites 39 to 47 share Chara39.DK4 at every sixth entry. For example, i = 41
@@ -62,6 +66,7 @@ Class cBitmap
                     Dim Pb() As Byte = New cLs(FileName).item((i - 39) * 6, True)
                     Dim Source As Bitmap = Image.FromStream(New MemoryStream(Pb))
                     Dim Result As Bitmap = Source.Clone(Rect, Imaging.PixelFormat.DontCare)
+                    Source.Dispose()
                     Result.MakeTransparent()
                     Return Result
                 ' Sprites 48 and 49 share Chara40.DK4 with a stride of 3, so they read entries 0
@@ -71,6 +76,7 @@ Class cBitmap
                     Dim Pb() As Byte = New cLs(FileName).item((i - 48) * 3, True)
                     Dim Source As Bitmap = Image.FromStream(New MemoryStream(Pb))
                     Dim Result As Bitmap = Source.Clone(Rect, Imaging.PixelFormat.DontCare)
+                    Source.Dispose()
                     Result.MakeTransparent()
                     Return Result
                 ' Sprites 50 to 52 share Chara41.DK4 with a stride of 4, so they read entries 0, 4
@@ -80,6 +86,7 @@ Class cBitmap
                     Dim Pb() As Byte = New cLs(FileName).item((i - 50) * 4, True)
                     Dim Source As Bitmap = Image.FromStream(New MemoryStream(Pb))
                     Dim Result As Bitmap = Source.Clone(Rect, Imaging.PixelFormat.DontCare)
+                    Source.Dispose()
                     Result.MakeTransparent()
                     Return Result
             End Select
@@ -146,7 +153,9 @@ Class cBitmap
                 Dim Pb() As Byte = mBitmap.Remains.item(i, True)
                 Dim Result As Bitmap = Image.FromStream(New MemoryStream(Pb))
                 ' Only the 320x240 area at (164, 43) of the discovery image is returned.
-                Return Result.Clone(New Rectangle(164, 43, 320, 240), Imaging.PixelFormat.DontCare)
+                Dim Crop As Bitmap = Result.Clone(New Rectangle(164, 43, 320, 240), Imaging.PixelFormat.DontCare)
+                Result.Dispose()
+                Return Crop
         End Select
         Return Nothing
     End Function

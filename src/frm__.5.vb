@@ -74,8 +74,8 @@ Partial Class frm舰队
             .AddItem(Nothing, "N/A") '-1
 
             ' Images are made on a thread-pool thread after this method returns and handed to the
-            ' list on its own thread, so the list is usable by text first. Count - 2 skips the trailing "N/A" entry, which has no
-            ' image.
+            ' list on its own thread, so the list is usable by text first. Count - 2 skips the
+            ' trailing "N/A" entry, which has no image.
             Dim async As New MethodInvoker(Sub()
                                                For i As Integer = 0 To .Items.Count - 2
                                                    Dim itm As ImageComboBox.ImageItem = .Item(i)

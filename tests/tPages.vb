@@ -80,7 +80,7 @@ Public Class t页面
             显示("势力")
             With 窗体.frm势力
                 Dim 已填 As Func(Of Boolean) = Function() Enumerable.Range(0, 25).All(Function(i) CType(.pnl.Controls("pic势力" & i), PictureBoxEx).Image IsNot Nothing) _
-                    AndAlso .cbo总司令.Item(.cbo总司令.Items.Count - 2).Image IsNot Nothing AndAlso .cbo头领势力.Item(24).Image IsNot Nothing
+                    AndAlso .cbo总司令.Item(.cbo总司令.Items.Count - 2).Image IsNot Nothing AndAlso .cbo头领势力.Item(.cbo头领势力.Items.Count - 2).Image IsNot Nothing
                 Dim t As Date = Now
                 Do Until 已填() OrElse (Now - t).TotalSeconds > 20
                     Application.DoEvents()

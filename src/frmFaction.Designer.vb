@@ -1,4 +1,0 @@
-Partial Class frm势力
-    Inherits System.Windows.Forms.Form
-
-End Class

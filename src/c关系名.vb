@@ -13,7 +13,7 @@ Class c关系名
 	
 	Sub New(i As Integer)
 		' Slots are four bytes apart. The name is read at the pointer minus &H401A00.
-		add = BA + 4 * i
+		add = BA + LEN * i
 	End Sub
 	
 	Public ReadOnly Property 名称 As String

@@ -20,7 +20,7 @@ Class c势力名
 	Sub New(i As Integer)
 		' Slots are four bytes apart. Each slot holds a pointer that is rebased by &H401A00 into
 		' the exe.
-		add = BA + 4 * i
+		add = BA + LEN * i
 	End Sub
 	
 	Public Property 名称 As String

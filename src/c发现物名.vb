@@ -12,7 +12,7 @@ Class c发现物名
 	Private add As Integer
 	
 	Sub New(i As Integer)
-		add = BA + 4 * i
+		add = BA + LEN * i
 	End Sub
 	
 	Public ReadOnly Property 名称 As String

@@ -13,7 +13,7 @@ Class c命令名
 	
 	Sub New(i As Integer)
 		' Slots are four bytes apart, so index 5 is at &H16E078+20 = &H16E08C.
-		add = BA + 4 * i
+		add = BA + LEN * i
 	End Sub
 	
 	Public ReadOnly Property 名称 As String

@@ -19,7 +19,7 @@ Class c宝物类型名
 	
 	Sub New(i As Integer)
 		' Slots are four bytes apart. The name lies at the stored pointer minus &H401A00 in exe.
-		add = BA + 4 * i
+		add = BA + LEN * i
 	End Sub
 	
 	Public ReadOnly Property 名称 As String

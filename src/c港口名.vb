@@ -1,12 +1,12 @@
 ''' <summary>
-''' Table of 4-byte name pointers in exe; the 4*i in New matches len.
+''' Table of 4-byte name pointers in exe.
 ''' </summary>
 Class c港口名
     Const ba = &H148AA0
     Const len = &H4
     Dim add As Integer
     Sub New(ByVal i As Integer)
-        add = ba + 4 * i
+        add = ba + len * i
     End Sub
     Shared Sub ReadAll()
         For i = 0 To UBound(i港口名)

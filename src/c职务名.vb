@@ -6,7 +6,7 @@ Class c职务名
     Const len = &H4
     Dim add As Integer
     Sub New(ByVal i As Integer)
-        add = ba + 4 * i
+        add = ba + len * i
     End Sub
     Shared Sub ReadAll()
         For i = 0 To UBound(i职务名)

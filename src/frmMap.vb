@@ -16,7 +16,7 @@ Friend Class frm航线图
         ' A saved value outside 0..7 clicks no button, which leaves no sea area checked.
         For i = 0 To 7
             If i = SelectedMap Then
-                Dim btn As ToolStripButton = TryCast(tool.Items("btn海域" & CStr(i)), ToolStripButton)
+                Dim btn As ToolStripButton = TryCast(tool.Items("btn海域" & i), ToolStripButton)
                 btn.PerformClick()
             End If
         Next
@@ -31,22 +31,22 @@ Friend Class frm航线图
     ''' </summary>
     Sub InitializeControl()
         For i = 0 To 7
-            Dim btn As ToolStripButton = TryCast(tool.Items("btn海域" & CStr(i)), ToolStripButton)
+            Dim btn As ToolStripButton = TryCast(tool.Items("btn海域" & i), ToolStripButton)
             btn.Text = 海域(i)
         Next
 
-        Dim bitMrak As Bitmap
+        Dim bitMark As Bitmap
 
         ' All markers of one kind share a single bitmap instance.
-        bitMrak = cBitmap.航线标记(4)
+        bitMark = cBitmap.航线标记(4)
         For i = 0 To UBound(mkr舰队)
             If mkr舰队(i) Is Nothing Then
                 mkr舰队(i) = New PictureBox
                 With mkr舰队(i)
-                    .Name = "mkr舰队" & CStr(i)
+                    .Name = "mkr舰队" & i
                     .Size = New Size(16, 16)
                     .BackColor = Color.Transparent
-                    .Image = bitMrak
+                    .Image = bitMark
                     AddHandler .MouseMove, AddressOf mkr_MouseMove
                     AddHandler .MouseDown, AddressOf mkr_MouseDown
                     AddHandler .MouseEnter, AddressOf mkr_MouseEnter
@@ -56,15 +56,15 @@ Friend Class frm航线图
             End If
         Next
 
-        bitMrak = cBitmap.航线标记(13)
+        bitMark = cBitmap.航线标记(13)
         For i = 0 To UBound(mkr宝物)
             If mkr宝物(i) Is Nothing Then
                 mkr宝物(i) = New PictureBox
                 With mkr宝物(i)
-                    .Name = "mkr宝物" & CStr(i)
+                    .Name = "mkr宝物" & i
                     .Size = New Size(16, 16)
                     .BackColor = Color.Transparent
-                    .Image = bitMrak
+                    .Image = bitMark
                     AddHandler .MouseMove, AddressOf mkr_MouseMove
                     AddHandler .MouseDown, AddressOf mkr_MouseDown
                     AddHandler .MouseEnter, AddressOf mkr_MouseEnter
@@ -74,15 +74,15 @@ Friend Class frm航线图
             End If
         Next
 
-        bitMrak = cBitmap.航线标记(0)
+        bitMark = cBitmap.航线标记(0)
         For i = 0 To UBound(mkr港口)
             If mkr港口(i) Is Nothing Then
                 mkr港口(i) = New PictureBox
                 With mkr港口(i)
-                    .Name = "mkr港口" & CStr(i)
+                    .Name = "mkr港口" & i
                     .Size = New Size(16, 16)
                     .BackColor = Color.Transparent
-                    .Image = bitMrak
+                    .Image = bitMark
                     AddHandler .MouseMove, AddressOf mkr_MouseMove
                     AddHandler .MouseDown, AddressOf mkr_MouseDown
                     AddHandler .MouseEnter, AddressOf mkr_MouseEnter
@@ -197,7 +197,7 @@ Friend Class frm航线图
         ' refreshes the markers.
         If sender.Checked = False Then
             For i = 0 To 7
-                Dim btn As ToolStripButton = TryCast(tool.Items("btn海域" & CStr(i)), ToolStripButton)
+                Dim btn As ToolStripButton = TryCast(tool.Items("btn海域" & i), ToolStripButton)
                 With btn
                     If btn Is sender Then
                         .Checked = True
@@ -307,7 +307,7 @@ Friend Class frm航线图
         pt坐标 = New Point(pt.X / pic航线图.Width * 东西跨度(SelectedMap) + i海域(SelectedMap).左上角坐标.X, _
                            pt.Y / pic航线图.Height * 南北跨度(SelectedMap) + i海域(SelectedMap).左上角坐标.Y)
 
-        lbl坐标.Text = CStr(pt坐标.X) & "," & CStr(pt坐标.Y) & _
+        lbl坐标.Text = pt坐标.X & "," & pt坐标.Y & _
                        "(" & 经纬度(pt坐标) & ")"
 
     End Sub

@@ -1,6 +1,6 @@
 Friend Class frm海员
 
-    Friend ControlInitialized As Boolean, ControlInitialized2 As Boolean
+    Friend ControlInitialized As Boolean, ImagesInitialized As Boolean
     Private tip As ToolTip
 
     '窗体加载
@@ -66,13 +66,13 @@ Friend Class frm海员
 
         ControlInitialized = True
     End Sub
-    Public Sub InitializeControl2()
-        ' The faction thumbnails load through an asynchronous delegate call. ControlInitialized2
+    Public Sub InitializeImages()
+        ' The faction thumbnails load through an asynchronous delegate call. ImagesInitialized
         ' is set once the work is queued, not when it finishes.
         Dim m As New MethodInvoker(AddressOf InitImageForm)
         m.BeginInvoke(AddressOf myCallBack, Nothing)
 
-        ControlInitialized2 = True
+        ImagesInitialized = True
     End Sub
     Private Sub InitImageForm()
         Dim i As Integer
@@ -204,14 +204,14 @@ Friend Class frm海员
                         End If
                     Next i
                     ' These panels use 48-pixel thumbnails, while the faction lists use 32.
-                    If frm舰队.ControlInitialized2 Then frm舰队.cbo提督(id).Image = getThumb(cBitmap.头像(id), 48, True)
-                    If frm港口.ControlInitialized2 Then
+                    If frm舰队.ImagesInitialized Then frm舰队.cbo提督(id).Image = getThumb(cBitmap.头像(id), 48, True)
+                    If frm港口.ImagesInitialized Then
                         For i = 0 To frm港口.ip势力.Items.Count - 2
                             Dim item港口 As ItemPicker.ImageItem = frm港口.ip势力.Item(i)
                             If 总司令(i) = id Then item港口.Image = getThumb(cBitmap.头像(id), 32, True)
                         Next i
                     End If
-                    If frm势力.ControlInitialized2 Then
+                    If frm势力.ImagesInitialized Then
                         frm势力.cbo总司令(id).Image = getThumb(cBitmap.头像(id), 48, True)
                         For i = 0 To frm势力.cbo头领势力.Items.Count - 2
                             Dim item头领 As ImageComboBox.ImageItem = frm势力.cbo头领势力.Item(i)

@@ -13,22 +13,22 @@ Friend Class frmLvw
         Select Case SelectedObject
             Case "海员"
                 If Not frm海员.ControlInitialized Then frm海员.InitializeControl()
-                If Not frm海员.ControlInitialized2 Then frm海员.InitializeControl2()
+                If Not frm海员.ImagesInitialized Then frm海员.InitializeImages()
                 page = frm海员
             Case "舰队"
                 If Not frm舰队.ControlInitialized Then frm舰队.InitializeControl()
-                If Not frm舰队.ControlInitialized2 Then frm舰队.InitializeControl2()
+                If Not frm舰队.ImagesInitialized Then frm舰队.InitializeImages()
                 page = frm舰队
             Case "宝物"
                 If Not frm宝物.ControlInitialized Then frm宝物.InitializeControl()
                 page = frm宝物
             Case "港口"
                 If Not frm港口.ControlInitialized Then frm港口.InitializeControl()
-                If Not frm港口.ControlInitialized2 Then frm港口.InitializeControl2()
+                If Not frm港口.ImagesInitialized Then frm港口.InitializeImages()
                 page = frm港口
             Case "势力"
                 If Not frm势力.ControlInitialized Then frm势力.InitializeControl()
-                If Not frm势力.ControlInitialized2 Then frm势力.InitializeControl2()
+                If Not frm势力.ImagesInitialized Then frm势力.InitializeImages()
                 page = frm势力
         End Select
         显示于(page, split.Panel2)

@@ -37,11 +37,11 @@ Friend Class frmMain
         For Each f As String In 世界文件()
             btnWorld.DropDownItems.Add(IO.Path.GetFileNameWithoutExtension(f)).Tag = f
         Next
-        frm海员.ControlInitialized = False : frm海员.ControlInitialized2 = False
-        frm舰队.ControlInitialized = False : frm舰队.ControlInitialized2 = False
+        frm海员.ControlInitialized = False : frm海员.ImagesInitialized = False
+        frm舰队.ControlInitialized = False : frm舰队.ImagesInitialized = False
         frm宝物.ControlInitialized = False
-        frm港口.ControlInitialized = False : frm港口.ControlInitialized2 = False
-        frm势力.ControlInitialized = False : frm势力.ControlInitialized2 = False
+        frm港口.ControlInitialized = False : frm港口.ImagesInitialized = False
+        frm势力.ControlInitialized = False : frm势力.ImagesInitialized = False
         ' The route map's port list is part of the loaded data: pages that rename a port write it.
         frm航线图.InitializeControl()
         If SelectedObject <> "" Then 显示页面(SelectedObject)

@@ -77,6 +77,6 @@ Partial Class frm势力
     Dim tip As ToolTip
 
     Friend ControlInitialized As Boolean
-    Friend ControlInitialized2 As Boolean
+    Friend ImagesInitialized As Boolean
 
 End Class

@@ -78,16 +78,16 @@ Partial Friend Class frm势力
         ControlInitialized = True
     End Sub
 
-    Sub InitializeControl2()
+    Sub InitializeImages()
         ' Each job runs through the delegate's BeginInvoke on a thread-pool thread. The two can
         ' run at the same time and may still be running when this method returns.
-        Dim control As New MethodInvoker(AddressOf 更新下拉选单)
-        control.BeginInvoke(AddressOf myCallBack, Nothing)
-        control = New MethodInvoker(AddressOf 更新图片)
-        control.BeginInvoke(AddressOf myCallBack, Nothing)
+        Dim job As New MethodInvoker(AddressOf 更新下拉选单)
+        job.BeginInvoke(AddressOf myCallBack, Nothing)
+        job = New MethodInvoker(AddressOf 更新图片)
+        job.BeginInvoke(AddressOf myCallBack, Nothing)
 
         ' This flag is set as soon as the jobs are started, not when they finish.
-        ControlInitialized2 = True
+        ImagesInitialized = True
     End Sub
 
     Sub GetInfo()
@@ -155,7 +155,7 @@ Partial Friend Class frm势力
 
         ' The focus check keeps GetInfo's loading of a record from being written back to all
         ' selected records.
-        If CType(sender, ComboBox).Focused Then
+        If sender.Focused Then
             Dim index As Integer
             Dim item As ListViewItem
             With frmLvw.lvw
@@ -208,7 +208,7 @@ Partial Friend Class frm势力
 
         ' Only focused edits are written back. GetInfo sets control values from code, which raises
         ' ValueChanged without focus and must not be copied to every selected record.
-        If CType(sender, NumericUpDown).Focused Then
+        If sender.Focused Then
             Dim index As Integer
             Dim item As ListViewItem
             Dim target As Integer

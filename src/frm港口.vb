@@ -143,12 +143,12 @@ Partial Class frm港口
 
     '初始化势力设定控件
     ''' <summary>初始化设定控件的状态(第2页)</summary>
-    Friend ControlInitialized2 As Boolean
+    Friend ImagesInitialized As Boolean
     ''' <summary>
     ''' This is kept separate from InitializeControl because the portraits are looked up through
     ''' m势力.总司令 for each faction. Like the others, it skips the last N/A tile.
     ''' </summary>
-    Public Sub InitializeControl2()
+    Public Sub InitializeImages()
         Dim p势力asyncLoad As New MethodInvoker(
         Sub()
             Dim x As Integer
@@ -164,7 +164,7 @@ Partial Class frm港口
             End With
         End Sub)
         p势力asyncLoad.BeginInvoke(AddressOf myCallBack, Nothing)
-        ControlInitialized2 = True
+        ImagesInitialized = True
     End Sub
 
 

@@ -1,7 +1,7 @@
 Partial Class frm舰队
 
     Friend ControlInitialized As Boolean
-    Friend ControlInitialized2 As Boolean
+    Friend ImagesInitialized As Boolean
 
     Private tip As ToolTip
 
@@ -122,7 +122,7 @@ Partial Class frm舰队
     ''' <summary>
     ''' This fills only the admiral portraits. The flag is set before the images are loaded.
     ''' </summary>
-    Public Sub InitializeControl2()
+    Public Sub InitializeImages()
         Dim async As New MethodInvoker(Sub()
                                            With cbo提督
                                                For i As Integer = 0 To .Items.Count - 2
@@ -137,7 +137,7 @@ Partial Class frm舰队
                                        End Sub)
         async.BeginInvoke(AddressOf myCallBack, Nothing)
 
-        ControlInitialized2 = True
+        ImagesInitialized = True
     End Sub
 
 

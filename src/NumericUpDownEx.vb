@@ -24,8 +24,8 @@ Friend Class NumericUpDownEx
         Call MyBase.OnTextBoxTextChanged(source, e)
         ' An emptied box is refilled with Minimum if positive, else 0, before validation.
         If Text.Length = 0 Then
-            If [Minimum] > 0 Then
-                Text = [Minimum]
+            If Minimum > 0 Then
+                Text = Minimum
             Else
                 Text = 0
             End If

@@ -5,7 +5,7 @@ Class c技能
 	Private Const ba As Integer = &H173210
 	Private Const len As Integer = &H8
 
-	Private [add] As Integer
+	Private add As Integer
 
 	Public Sub New(ByVal i As Integer)
 		add = ba + len * i
@@ -32,7 +32,7 @@ Class c技能
 	''' </summary>
 	Default Public ReadOnly Property 能力(ByVal n As Integer) As Integer
 		Get
-			Return exe.ReadInt([add] + n * &H4)
+			Return exe.ReadInt(add + n * &H4)
 		End Get
 	End Property
 End Class

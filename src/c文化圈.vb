@@ -6,7 +6,7 @@ Class c文化圈
 	Private Const ba As Integer = &H14A7E8
 	Private Const len As Integer = &HDC
 
-	Private [add] As Integer
+	Private add As Integer
 
 	Public Sub New(ByVal i As Integer)
 		add = ba + len * i
@@ -30,7 +30,7 @@ Class c文化圈
 	''' </summary>
 	Public ReadOnly Property 名称() As String
 		Get
-			Dim a As Integer = exe.ReadInt([add])
+			Dim a As Integer = exe.ReadInt(add)
 			a -= &H401A00
 			Return 汉字(exe, a)
 		End Get
@@ -38,7 +38,7 @@ Class c文化圈
 
 	Public ReadOnly Property 海域 As Byte
 		Get
-			Return exe.ReadByte([add] + 4)
+			Return exe.ReadByte(add + 4)
 		End Get
 	End Property
 End Class

@@ -6,7 +6,7 @@ Class c星座
 	Private Const ba As Integer = &H1793A8
 	Private Const len As Integer = &H1C
 
-	Private [add] As Integer
+	Private add As Integer
 
 	Public Sub New(ByVal i As Integer)
 		add = ba + len * i
@@ -21,7 +21,7 @@ Class c星座
 
 	Public ReadOnly Property 名称() As String
 		Get
-			Dim a As Integer = exe.ReadInt([add])
+			Dim a As Integer = exe.ReadInt(add)
 			a -= &H401A00
 			Return 汉字(exe, a)
 		End Get

@@ -5,7 +5,7 @@ Class c标准船体
 	Private Const ba As Integer = &H148CF8
 	Private Const len As Integer = &H38
 
-	Private [add] As Integer
+	Private add As Integer
 
 	Public Sub New(ByVal i As Integer)
 		add = ba + len * i
@@ -29,7 +29,7 @@ Class c标准船体
 
 	Public ReadOnly Property 名称() As String
 		Get
-			Dim a As Integer = exe.ReadInt([add])
+			Dim a As Integer = exe.ReadInt(add)
 			a -= &H401A00
 			Return 汉字(exe, a)
 		End Get

@@ -6,7 +6,7 @@ Class c海员
 	Private Const ba As Integer = &H52B8
 	Private Const len As Integer = &H28
 
-	Private [add] As Integer
+	Private add As Integer
 
 	Public Sub New(ByVal i As Integer)
 		add = ba + len * i
@@ -30,7 +30,7 @@ Class c海员
 	''' </summary>
 	Default Public ReadOnly Property 字节(ByVal n As Integer) As Byte
 		Get
-			Return world.ReadByte([add] + n)
+			Return world.ReadByte(add + n)
 		End Get
 	End Property
 
@@ -39,28 +39,28 @@ Class c海员
 	''' </summary>
 	Public Property 经验(ByVal n As Integer) As Integer
 		Get
-			Return world.ReadInt([add] + &HC + n * 4)
+			Return world.ReadInt(add + &HC + n * 4)
 		End Get
 		Set(ByVal i As Integer)
-			world.WriteInt([add] + &HC + n * 4, i)
+			world.WriteInt(add + &HC + n * 4, i)
 		End Set
 	End Property
 
 	Public Property 航海经验 As Integer
 		Get
-			Return world.ReadInt([add] + &HC)
+			Return world.ReadInt(add + &HC)
 		End Get
 		Set(ByVal Value As Integer)
-			world.WriteInt([add] + &HC, Value)
+			world.WriteInt(add + &HC, Value)
 		End Set
 	End Property
 
 	Public Property 担当经验 As Integer
 		Get
-			Return world.ReadInt([add] + &H10)
+			Return world.ReadInt(add + &H10)
 		End Get
 		Set(ByVal Value As Integer)
-			world.WriteInt([add] + &H10, Value)
+			world.WriteInt(add + &H10, Value)
 		End Set
 	End Property
 
@@ -69,91 +69,91 @@ Class c海员
 	''' </summary>
 	Public Property 能力(ByVal n As Integer) As Byte
 		Get
-			Return world.ReadByte([add] + &H14 + n)
+			Return world.ReadByte(add + &H14 + n)
 		End Get
 		Set(ByVal b As Byte)
-			world.WriteByte([add] + &H14 + n, b)
+			world.WriteByte(add + &H14 + n, b)
 		End Set
 	End Property
 
 	Public Property 体力 As Byte
 		Get
-			Return world.ReadByte([add] + &H14)
+			Return world.ReadByte(add + &H14)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H14, Value)
+			world.WriteByte(add + &H14, Value)
 		End Set
 	End Property
 
 	Public Property 敏捷 As Byte
 		Get
-			Return world.ReadByte([add] + &H15)
+			Return world.ReadByte(add + &H15)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H15, Value)
+			world.WriteByte(add + &H15, Value)
 		End Set
 	End Property
 
 	Public Property 魅力 As Byte
 		Get
-			Return world.ReadByte([add] + &H16)
+			Return world.ReadByte(add + &H16)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H16, Value)
+			world.WriteByte(add + &H16, Value)
 		End Set
 	End Property
 
 	Public Property 智力 As Byte
 		Get
-			Return world.ReadByte([add] + &H17)
+			Return world.ReadByte(add + &H17)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H17, Value)
+			world.WriteByte(add + &H17, Value)
 		End Set
 	End Property
 
 	Public Property 精神 As Byte
 		Get
-			Return world.ReadByte([add] + &H18)
+			Return world.ReadByte(add + &H18)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H18, Value)
+			world.WriteByte(add + &H18, Value)
 		End Set
 	End Property
 
 	Public Property 运气 As Byte
 		Get
-			Return world.ReadByte([add] + &H19)
+			Return world.ReadByte(add + &H19)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H19, Value)
+			world.WriteByte(add + &H19, Value)
 		End Set
 	End Property
 
 	Public Property 性别 As Byte
 		Get
-			Return world.ReadByte([add] + &H1A)
+			Return world.ReadByte(add + &H1A)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H1A, Value)
+			world.WriteByte(add + &H1A, Value)
 		End Set
 	End Property
 
 	Public Property 不详 As Byte
 		Get
-			Return world.ReadByte([add] + &H1B)
+			Return world.ReadByte(add + &H1B)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H1B, Value)
+			world.WriteByte(add + &H1B, Value)
 		End Set
 	End Property
 
 	Public Property 个性 As Byte
 		Get
-			Return world.ReadByte([add] + &H1C)
+			Return world.ReadByte(add + &H1C)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H1C, Value)
+			world.WriteByte(add + &H1C, Value)
 		End Set
 	End Property
 
@@ -163,7 +163,7 @@ Class c海员
 	''' </summary>
 	Public Property 星座 As Integer
 		Get
-			Return world.ReadByte([add] + &H1D)
+			Return world.ReadByte(add + &H1D)
 		End Get
 		Set(ByVal Value As Integer)
 			Dim b As Byte
@@ -172,7 +172,7 @@ Class c海员
 			Else
 				b = UBound(m海员.i星座) + 2
 			End If
-			world.WriteByte([add] + &H1D, b)
+			world.WriteByte(add + &H1D, b)
 		End Set
 	End Property
 
@@ -181,7 +181,7 @@ Class c海员
 	''' </summary>
 	Public Property 势力 As Integer
 		Get
-			Return world.ReadByte([add] + &H1E)
+			Return world.ReadByte(add + &H1E)
 		End Get
 		Set(ByVal Value As Integer)
 			Dim b As Byte
@@ -190,7 +190,7 @@ Class c海员
 			Else
 				b = UBound(m势力.i势力) + 2
 			End If
-			world.WriteByte([add] + &H1E, b)
+			world.WriteByte(add + &H1E, b)
 		End Set
 	End Property
 
@@ -200,7 +200,7 @@ Class c海员
 	''' </summary>
 	Public Property 头像 As Integer
 		Get
-			Return world.ReadByte([add] + &H1F)
+			Return world.ReadByte(add + &H1F)
 		End Get
 		Set(ByVal Value As Integer)
 			Dim b As Byte
@@ -209,25 +209,25 @@ Class c海员
 			Else
 				b = Value
 			End If
-			world.WriteByte([add] + &H1F, b)
+			world.WriteByte(add + &H1F, b)
 		End Set
 	End Property
 
 	Public Property 偏移 As Byte
 		Get
-			Return world.ReadByte([add] + &H20)
+			Return world.ReadByte(add + &H20)
 		End Get
 		Set(ByVal Value As Byte)
-			world.WriteByte([add] + &H20, Value)
+			world.WriteByte(add + &H20, Value)
 		End Set
 	End Property
 
 	Public Property 隐退 As Integer
 		Get
-			Return world.ReadInt([add] + &H24)
+			Return world.ReadInt(add + &H24)
 		End Get
 		Set(ByVal Value As Integer)
-			world.WriteInt([add] + &H24, Value)
+			world.WriteInt(add + &H24, Value)
 		End Set
 	End Property
 End Class
